@@ -110,7 +110,9 @@ Public Class frmUpdate
     End Sub
 
 
-    Private Sub Form_Load(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Form_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+        realSize = Me.Size
+        strIniPath = GetCurrentDirectory() & "\EBI.ini"
         ResizeForm()
 
         If Not System.IO.File.Exists(GetCurrentDirectory() & "\EBI.ini") Then
@@ -185,7 +187,7 @@ Public Class frmUpdate
 
     End Sub
 
-    Private Sub frmUpdate_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmUpdate_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
         ResizeForm()
     End Sub
 
@@ -193,7 +195,7 @@ Public Class frmUpdate
         Return System.IO.Path.GetDirectoryName(System.Reflection.Assembly.GetExecutingAssembly().GetModules()(0).FullyQualifiedName)
     End Function
 
-    Private Sub btnUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         StartUpdate()
     End Sub
     Private Sub AllDone(ByVal sender As Object, ByVal e As EventArgs)
@@ -281,7 +283,7 @@ Public Class frmUpdate
         End Try
     End Sub
 
-    Private Sub btnIptal_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnIptal_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnIptal.Click
         Me.Close()
         Start_FENBEDOR_MOBIL()
     End Sub
