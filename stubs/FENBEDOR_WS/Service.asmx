@@ -1,0 +1,1 @@
+<%@ WebService Language="VB" Class="FENBEDOR_WS.Service, FENBEDOR_WS" %>
