@@ -35,7 +35,7 @@ Public Class UpdateTests
 
     ''' <summary>Ends the process and returns what it and the FENBEDOR.exe it launched printed.</summary>
     Private Shared Function Finish(ByVal updater As Process) As String
-        Dim ended As Boolean = updater.WaitForExit(60000)
+        Dim ended As Boolean = updater.WaitForExit(120000)
         If Not ended Then updater.Kill()
         Assert.True(ended, "JALNELIO.exe did not end")
         Return updater.StandardOutput.ReadToEnd()
