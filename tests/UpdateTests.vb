@@ -27,7 +27,7 @@ Public Class UpdateTests
     End Function
 
     Private Shared Function Xdotool(ByVal args As String) As String
-        Dim tool As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim tool As Process = Process.Start(New ProcessStartInfo("timeout", "60 xdotool " & args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Dim printed As String = tool.StandardOutput.ReadToEnd()
         tool.WaitForExit()
         Return printed.Trim()
