@@ -34,9 +34,10 @@ Public Class StandIn
         End Get
     End Property
 
-    Public Sub WaitFor(ByVal text As String)
+    ''' <summary>Waits until the stand-in prints text, past the first <paramref name="from"/> characters.</summary>
+    Public Sub WaitFor(ByVal text As String, Optional ByVal from As Integer = 0)
         Dim until As Date = Now.AddSeconds(30)
-        While Not Printed.Contains(text)
+        While Printed.IndexOf(text, from) < 0
             If Now > until Then Throw New TimeoutException("the stand-in never printed " & text & ":" & vbLf & Printed)
             Threading.Thread.Sleep(100)
         End While

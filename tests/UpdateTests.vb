@@ -54,10 +54,11 @@ Public Class UpdateTests
     ''' <summary>The first download finds no file, so the form stays open; then its button is clicked.</summary>
     Private Function ClickAfterFailedDownload(ByVal buttonName As String) As String
         Dim updater As Process
+        Dim printedBefore As Integer = standIn.Printed.Length
         File.Move(Served, Served & ".off")
         Try
             updater = Start()
-            standIn.WaitFor("GET /FENBEDOR_WS/Update/FENBEDOR.exe 404")
+            standIn.WaitFor("GET /FENBEDOR_WS/Update/FENBEDOR.exe 404", printedBefore)
             Xdotool("search --sync --onlyvisible --name Fenbedor")
         Finally
             File.Move(Served & ".off", Served)
