@@ -146,7 +146,6 @@ Public Class frmUpdate
         UpdateFileUrl = "FENBEDOR.exe"
 
         StartUpdate()
-        Application.DoEvents()
 
     End Sub
 
