@@ -63,6 +63,7 @@ Public Class UpdateTests
         Finally
             File.Move(Served & ".off", Served)
         End Try
+        ' Mono writes the buttons' texts into WM_NAME as UTF-8 bytes, so they are found by their ASCII ends.
         Xdotool("mousemove --window " & Xdotool("search --name " & buttonName) & " 5 3 click 1")
         Return Finish(updater)
     End Function
