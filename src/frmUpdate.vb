@@ -229,6 +229,11 @@ Public Class frmUpdate
         Me.Close()
     End Sub
 
+    Private Sub DownloadFailed(ByVal sender As Object, ByVal e As EventArgs)
+        Cursor.Current = Cursors.Default
+        MsgBox(m_Status)
+    End Sub
+
     Private Sub Start_FENBEDOR_MOBIL()
 
         Dim newProcess As New System.Diagnostics.Process
@@ -252,6 +257,9 @@ Public Class frmUpdate
         Try
             m_resp = DirectCast(m_req.EndGetResponse(res), System.Net.HttpWebResponse)
         Catch exc As System.Net.WebException
+            If exc.Response IsNot Nothing Then exc.Response.Close()
+            m_Status = exc.Message
+            If Not Me.IsDisposed Then Me.Invoke(New EventHandler(AddressOf DownloadFailed))
             Exit Sub
         End Try
         dataBuffer = New Byte(65536) {}
@@ -274,11 +282,21 @@ Public Class frmUpdate
             Else
                 m_fs.Close()
                 m_fs = Nothing
+                m_resp.Close()
 
                 Me.Invoke(New EventHandler(AddressOf AllDone))
                 pbVal = 0
             End If
         Catch exc As Exception
+            m_resp.Close()
+            Try
+                If m_fs IsNot Nothing Then m_fs.Close()
+            Catch
+            End Try
+            m_fs = Nothing
+            pbVal = 0
+            m_Status = exc.Message
+            If Not Me.IsDisposed Then Me.Invoke(New EventHandler(AddressOf DownloadFailed))
         End Try
     End Sub
 

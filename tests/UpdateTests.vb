@@ -51,7 +51,14 @@ Public Class UpdateTests
         Assert.Equal(New String() {own(3), own(4)}, File.ReadAllLines(Ini))
     End Sub
 
-    ''' <summary>The first download finds no file, so the form stays open; then its button is clicked.</summary>
+    ''' <summary>Clicks the visible window, a button among them, whose name fits, once it is shown.</summary>
+    Private Shared Sub Click(ByVal windowName As String)
+        Dim window As String = Xdotool("search --sync --onlyvisible --name " & windowName)
+        Assert.True(window <> "", windowName & " was never shown")
+        Xdotool("mousemove --window " & window & " 5 3 click 1")
+    End Sub
+
+    ''' <summary>The first download finds no file: its error is shown and the form stays open; then its button is clicked.</summary>
     Private Function ClickAfterFailedDownload(ByVal buttonName As String) As String
         Dim updater As Process
         Dim printedBefore As Integer = standIn.Printed.Length
@@ -59,12 +66,12 @@ Public Class UpdateTests
         Try
             updater = Start()
             standIn.WaitFor("GET /FENBEDOR_WS/Update/FENBEDOR.exe 404", printedBefore)
-            Xdotool("search --sync --onlyvisible --name Fenbedor")
+            Click("^OK$")
         Finally
             File.Move(Served & ".off", Served)
         End Try
         ' Mono writes the buttons' texts into WM_NAME as UTF-8 bytes, so they are found by their ASCII ends.
-        Xdotool("mousemove --window " & Xdotool("search --name " & buttonName) & " 5 3 click 1")
+        Click(buttonName)
         Return Finish(updater)
     End Function
 
@@ -77,6 +84,18 @@ Public Class UpdateTests
     <Fact>
     Public Sub GuncelleRunsTheDownloadAgain()
         Dim printed As String = ClickAfterFailedDownload("ncelle$")
+        Assert.Equal(File.ReadAllBytes(Served), File.ReadAllBytes(Downloaded))
+        Assert.Contains("FENBEDOR started from", printed)
+    End Sub
+
+    <Fact>
+    Public Sub AFailedWriteIsShownAndGuncelleWritesAgain()
+        Process.Start("ln", "-s /dev/full " & Downloaded).WaitForExit()
+        Dim updater As Process = Start()
+        Click("^OK$")
+        File.Delete(Downloaded)
+        Click("ncelle$")
+        Dim printed As String = Finish(updater)
         Assert.Equal(File.ReadAllBytes(Served), File.ReadAllBytes(Downloaded))
         Assert.Contains("FENBEDOR started from", printed)
     End Sub
