@@ -262,8 +262,8 @@ Public Class frmUpdate
             If Not Me.IsDisposed Then Me.Invoke(New EventHandler(AddressOf DownloadFailed))
             Exit Sub
         End Try
-        dataBuffer = New Byte(65536) {}
-        maxVal = CInt(Fix(m_resp.ContentLength))
+        dataBuffer = New Byte(DataBlockSize) {}
+        maxVal = CInt(m_resp.ContentLength)
         pbProgress.Invoke(New EventHandler(AddressOf SetProgressMax))
         m_fs = New System.IO.FileStream("\BACKUP\FENBEDOR\" & UpdateFileUrl, IO.FileMode.Create)
 
